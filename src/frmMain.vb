@@ -6,13 +6,14 @@ Public Class frmMain
         Dim dblTotal As Double = 0
         Dim strPrompt As String = "Enter a nonnegative number.  " &
                                   "Enter -1 to terminate entering numbers."
-        ' Read before the loop, so an immediate -1 skips it entirely.
-        dblNextNumber = CDbl(InputBox(strPrompt, "Enter a number"))
+        ' Read before the loop, so an immediate -1 skips it entirely; an answer that isn't
+        ' a number (Cancel, empty) ends the entry as -1 does.
+        If Not Double.TryParse(InputBox(strPrompt, "Enter a number"), dblNextNumber) Then dblNextNumber = -1
         ' Tested before adding, so -1 never reaches the total or count.
         Do While dblNextNumber <> -1
             intNumbersEntered += 1  ' increment counter
             dblTotal += dblNextNumber
-            dblNextNumber = CDbl(InputBox(strPrompt, "Enter a number"))
+            If Not Double.TryParse(InputBox(strPrompt, "Enter a number"), dblNextNumber) Then dblNextNumber = -1
         Loop
 
         ' Guards the division by zero; e.g. entering 4, 6, -1 shows 10 / 2 = 5.

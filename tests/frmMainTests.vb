@@ -35,6 +35,7 @@ Public Class frmMainTests
     <Fact>
     Public Sub ShowsTheAverageOfTheNumbersBeforeMinusOne()
         Assert.Equal({"Average: 7", "Average"}, Average("4", "6", "11", "-1"))
+        Assert.Equal({"Average: 5", "Average"}, Average("4", "6", ""))
     End Sub
 
     <Fact>
